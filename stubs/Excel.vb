@@ -96,10 +96,7 @@ Public Class Range
     ''' <summary>
     ''' The height of every row of the sheet.
     ''' </summary>
-    Public Property RowHeight As Object
-        Get
-            Return Sheet.RowHeight
-        End Get
+    Public WriteOnly Property RowHeight As Object
         Set(value As Object)
             Sheet.RowHeight = CDbl(value)
         End Set
@@ -111,11 +108,7 @@ Public Class Range
     Public Property HorizontalAlignment As Object
     Public Property VerticalAlignment As Object
 
-    Public Property ColumnWidth As Object
-        Get
-            If Target Is Sheet Then Return Sheet.ColumnWidth
-            Return CType(Target, IXLColumn).Width
-        End Get
+    Public WriteOnly Property ColumnWidth As Object
         Set(value As Object)
             If Target Is Sheet Then Sheet.ColumnWidth = CDbl(value) Else CType(Target, IXLColumn).Width = CDbl(value)
         End Set
@@ -129,19 +122,13 @@ Public Class Font
         Me.Target = Target
     End Sub
 
-    Public Property Name As Object
-        Get
-            Return Target.FontName
-        End Get
+    Public WriteOnly Property Name As Object
         Set(value As Object)
             Target.FontName = CStr(value)
         End Set
     End Property
 
-    Public Property Size As Object
-        Get
-            Return Target.FontSize
-        End Get
+    Public WriteOnly Property Size As Object
         Set(value As Object)
             Target.FontSize = CDbl(value)
         End Set
