@@ -61,7 +61,7 @@ Public Class Worksheet
 End Class
 
 ''' <summary>
-''' The sheet's Cells or Columns, or one column of them.
+''' The sheet's Cells or Columns, or one column of them, whose width Columns(n).ColumnWidth sets.
 ''' </summary>
 Public Class Range
     Private ReadOnly Sheet As IXLWorksheet
@@ -110,7 +110,7 @@ Public Class Range
 
     Public WriteOnly Property ColumnWidth As Object
         Set(value As Object)
-            If Target Is Sheet Then Sheet.ColumnWidth = CDbl(value) Else CType(Target, IXLColumn).Width = CDbl(value)
+            CType(Target, IXLColumn).Width = CDbl(value)
         End Set
     End Property
 End Class
