@@ -76,65 +76,68 @@ Public Class Form1
 
         Dim sr As StreamReader = New StreamReader(TextBoxTxt.Text, System.Text.Encoding.Default)
 
-        Dim app_ex As New Excel.Application
-        ' With alerts off, SaveAs overwrites an existing file without a prompt that the hidden
-        ' Excel would block on.
-        app_ex.DisplayAlerts = False
-        app_ex.Visible = False
-        Dim book_ex As Excel.Workbook = app_ex.Workbooks.Add
+        Try
+            Dim app_ex As New Excel.Application
+            ' With alerts off, SaveAs overwrites an existing file without a prompt that the hidden
+            ' Excel would block on.
+            app_ex.DisplayAlerts = False
+            app_ex.Visible = False
+            Dim book_ex As Excel.Workbook = app_ex.Workbooks.Add
 
-        Dim sheet_ex As Excel.Worksheet = book_ex.Sheets(1)
+            Dim sheet_ex As Excel.Worksheet = book_ex.Sheets(1)
 
-        tempLine = ""
+            tempLine = ""
 
-        Do Until sr.Peek() < 0
-            txt_linenumber = txt_linenumber + 1
-            ToolStripProgressBar1.PerformStep()
-            ToolStripProgressBar1.Value = txt_linenumber
-            ToolStripStatusLabel1.Text = "正在读取并写入..." & txt_alllines & "/" & txt_linenumber
-            Application.DoEvents()
-            ' This runs on the UI thread. DoEvents keeps the status repainting, and the sleep adds
-            ' 50 ms per line, so 1,000 lines take at least 50 seconds.
-            System.Threading.Thread.Sleep(50)
+            Do Until sr.Peek() < 0
+                txt_linenumber = txt_linenumber + 1
+                ToolStripProgressBar1.PerformStep()
+                ToolStripProgressBar1.Value = txt_linenumber
+                ToolStripStatusLabel1.Text = "正在读取并写入..." & txt_alllines & "/" & txt_linenumber
+                Application.DoEvents()
+                ' This runs on the UI thread. DoEvents keeps the status repainting, and the sleep adds
+                ' 50 ms per line, so 1,000 lines take at least 50 seconds.
+                System.Threading.Thread.Sleep(50)
 
-            ' A line of only spaces trims to empty and gets no row.
-            tempLine = Trim(sr.ReadLine())
-            If Not tempLine = "" Then
-                txt_validlines = txt_validlines + 1
-                ' The delimiter is read on every line, which is why the radio buttons are disabled
-                ' while converting.
-                Dim Array() As String = tempLine.Split(CChar(getRB()))
-                For t = 0 To UBound(Array)
-                    If Not Array(t) Is Nothing Then
-                        If Not Array(t) = "" Then
-                            ' Rows follow txt_validlines, so blank lines leave no gaps. Empty
-                            ' fields are skipped but keep their column, so "a,,c" puts c in column
-                            ' 3.
-                            sheet_ex.Cells(txt_validlines, t + 1) = Array(t)
+                ' A line of only spaces trims to empty and gets no row.
+                tempLine = Trim(sr.ReadLine())
+                If Not tempLine = "" Then
+                    txt_validlines = txt_validlines + 1
+                    ' The delimiter is read on every line, which is why the radio buttons are disabled
+                    ' while converting.
+                    Dim Array() As String = tempLine.Split(CChar(getRB()))
+                    For t = 0 To UBound(Array)
+                        If Not Array(t) Is Nothing Then
+                            If Not Array(t) = "" Then
+                                ' Rows follow txt_validlines, so blank lines leave no gaps. Empty
+                                ' fields are skipped but keep their column, so "a,,c" puts c in column
+                                ' 3.
+                                sheet_ex.Cells(txt_validlines, t + 1) = Array(t)
+                            End If
                         End If
-                    End If
-                Next
-            End If
-        Loop
-        sr.Close()
+                    Next
+                End If
+            Loop
 
-        sheet_ex.Cells.Font.Name = "Arial"
-        sheet_ex.Cells.Font.Size = 10
-        sheet_ex.Cells.RowHeight = 15
-        sheet_ex.Cells.HorizontalAlignment = 1
-        sheet_ex.Cells.VerticalAlignment = 3
-        sheet_ex.Columns(1).ColumnWidth = 30
-        sheet_ex.Columns(2).ColumnWidth = 15
-        sheet_ex.Columns(3).ColumnWidth = 15
-        sheet_ex.Columns(4).ColumnWidth = 15
-        sheet_ex.Columns(5).ColumnWidth = 15
-        sheet_ex.Columns(6).ColumnWidth = 40
-        sheet_ex = Nothing
-        book_ex.SaveAs(TextBoxExcel.Text)
-        book_ex.Close()
-        book_ex = Nothing
-        app_ex.Quit()
-        app_ex = Nothing
+            sheet_ex.Cells.Font.Name = "Arial"
+            sheet_ex.Cells.Font.Size = 10
+            sheet_ex.Cells.RowHeight = 15
+            sheet_ex.Cells.HorizontalAlignment = 1
+            sheet_ex.Cells.VerticalAlignment = 3
+            sheet_ex.Columns(1).ColumnWidth = 30
+            sheet_ex.Columns(2).ColumnWidth = 15
+            sheet_ex.Columns(3).ColumnWidth = 15
+            sheet_ex.Columns(4).ColumnWidth = 15
+            sheet_ex.Columns(5).ColumnWidth = 15
+            sheet_ex.Columns(6).ColumnWidth = 40
+            sheet_ex = Nothing
+            book_ex.SaveAs(TextBoxExcel.Text)
+            book_ex.Close()
+            book_ex = Nothing
+            app_ex.Quit()
+            app_ex = Nothing
+        Finally
+            sr.Close()
+        End Try
 
         ' Drop the sheet, book and application references and collect, so the runtime can release
         ' the Excel COM objects after Quit.
