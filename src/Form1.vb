@@ -12,16 +12,16 @@ Public Class Form1
     ''' This returns the selected delimiter, or a comma if none is checked.
     ''' </summary>
     Public Function getRB() As String
-        Dim u_rb_array() As String = {",", ";", "|"}
+        Dim delimiters() As String = {",", ";", "|"}
 
         If RadioButton1.Checked Then
-            Return u_rb_array(0)
+            Return delimiters(0)
         ElseIf RadioButton2.Checked Then
-            Return u_rb_array(1)
+            Return delimiters(1)
         ElseIf RadioButton3.Checked Then
-            Return u_rb_array(2)
+            Return delimiters(2)
         Else
-            Return u_rb_array(0)
+            Return delimiters(0)
         End If
     End Function
 
