@@ -104,14 +104,14 @@ Public Class Form1
                     txt_validlines = txt_validlines + 1
                     ' The delimiter is read on every line, which is why the radio buttons are disabled
                     ' while converting.
-                    Dim Array() As String = tempLine.Split(CChar(getRB()))
-                    For t = 0 To UBound(Array)
-                        If Not Array(t) Is Nothing Then
-                            If Not Array(t) = "" Then
+                    Dim fields() As String = tempLine.Split(CChar(getRB()))
+                    For t = 0 To UBound(fields)
+                        If Not fields(t) Is Nothing Then
+                            If Not fields(t) = "" Then
                                 ' Rows follow txt_validlines, so blank lines leave no gaps. Empty
                                 ' fields are skipped but keep their column, so "a,,c" puts c in column
                                 ' 3.
-                                sheet_ex.Cells(txt_validlines, t + 1) = Array(t)
+                                sheet_ex.Cells(txt_validlines, t + 1) = fields(t)
                             End If
                         End If
                     Next
