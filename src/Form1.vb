@@ -155,12 +155,12 @@ Public Class Form1
     ''' <summary>
     ''' With no argument, this disables the controls.
     ''' </summary>
-    Public Sub buttonEnable(Optional ByVal b_e As Boolean = False)
-        Button1.Enabled = b_e
-        Button2.Enabled = b_e
-        RadioButton1.Enabled = b_e
-        RadioButton2.Enabled = b_e
-        RadioButton3.Enabled = b_e
+    Public Sub buttonEnable(Optional ByVal enable As Boolean = False)
+        Button1.Enabled = enable
+        Button2.Enabled = enable
+        RadioButton1.Enabled = enable
+        RadioButton2.Enabled = enable
+        RadioButton3.Enabled = enable
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
