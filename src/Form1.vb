@@ -170,11 +170,11 @@ Public Class Form1
         Dim openFileName = ""
 
         If Not p_txt = "" Then
-            Dim tempStrarr() = Split(p_txt, "\")
+            Dim pathParts() = Split(p_txt, "\")
 
             ' This keeps the path up to the last backslash, so C:\data\a.txt starts the dialog in
             ' C:\data\.
-            openFileDir = p_txt.Substring(0, p_txt.Length - tempStrarr(UBound(tempStrarr)).Length)
+            openFileDir = p_txt.Substring(0, p_txt.Length - pathParts(UBound(pathParts)).Length)
         Else
             openFileDir = "::{20D04FE0-3AEA-1069-A2D8-08002B30309D}"
         End If
